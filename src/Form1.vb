@@ -75,6 +75,7 @@ Public Class Form1
                     fileReader = New System.IO.StreamReader(response.GetResponseStream())
                     ' Read the stream 
                     Dim resultText As String = fileReader.ReadToEnd
+                    response.Close()
                     resultText = Trim(resultText)
                     urlList.Items.Add(resultText)
                     'tinyurl.com short .. end
@@ -105,6 +106,7 @@ Public Class Form1
                     Dim gooDataResponse = goo_response.GetResponseStream()
                     Dim gooStreamReader As New System.IO.StreamReader(gooDataResponse)
                     Dim gob_response As String = gooStreamReader.ReadToEnd().ToString()
+                    goo_response.Close()
                     Dim replced As String = Replace(Replace(Replace(Replace(Replace(gob_response, Chr(34), ""), "}", ""), "{", ""), ":", "", 1, 1), "id", "")
                     tinyurl = replced.Trim()
                     urlList.Items.Add(tinyurl)
@@ -123,6 +125,7 @@ Public Class Form1
                     fileReader = New System.IO.StreamReader(response.GetResponseStream())
                     ' Read the stream 
                     Dim resultText As String = fileReader.ReadToEnd
+                    response.Close()
                     tinyurl = resultText.Trim()
                     urlList.Items.Add(tinyurl)
                     'clicky.me short .. end
@@ -140,6 +143,7 @@ Public Class Form1
                     fileReader = New System.IO.StreamReader(response.GetResponseStream())
                     ' Read the stream 
                     Dim resultText As String = fileReader.ReadToEnd
+                    response.Close()
                     ' If the reply has no "shortUrl", index 1 does not exist and the outer Catch
                     ' runs. That skips every later service and the result window.
                     Dim xresultText() As String = Split(resultText, "shortUrl")
@@ -164,6 +168,7 @@ Public Class Form1
                     fileReader = New System.IO.StreamReader(response.GetResponseStream())
                     ' Read the stream 
                     Dim resultText As String = fileReader.ReadToEnd
+                    response.Close()
                     Dim splito() As String = Split(resultText, "short_url")
                     ' The text after "short_url" also holds the following JSON fields, so it is
                     ' cut at the first comma to keep only this value.
@@ -186,6 +191,7 @@ Public Class Form1
                     fileReader = New System.IO.StreamReader(response.GetResponseStream())
                     ' Read the stream 
                     Dim resultText As String = fileReader.ReadToEnd
+                    response.Close()
                     tinyurl = resultText.Trim()
                     urlList.Items.Add(tinyurl)
                     'is.gd short..end
@@ -204,6 +210,7 @@ Public Class Form1
                     fileReader = New System.IO.StreamReader(response.GetResponseStream())
                     ' Read the stream 
                     Dim resultText As String = fileReader.ReadToEnd
+                    response.Close()
                     tinyurl = resultText.Trim()
                     urlList.Items.Add(tinyurl)
                     'mcaf.ee short.end
@@ -250,7 +257,7 @@ Public Class Form1
 
         ' Empty parameters are left out of the query string altogether.
         If ToShorten.Long_URL <> String.Empty Then
-            shorten_url += "&uri=" + ToShorten.Long_URL
+            shorten_url += "&longUrl=" + ToShorten.Long_URL
         End If
 
         If ToShorten.Domain <> String.Empty Then
@@ -336,6 +343,7 @@ Public Class Form1
                     fileReader = New System.IO.StreamReader(response.GetResponseStream())
                     ' Read the stream 
                     Dim resultText As String = fileReader.ReadToEnd
+                    response.Close()
                     ' The longurl.org JSON reply is split on "long-url". As with ow.ly, quotes,
                     ' backslashes and braces are then stripped, and only the first colon, the key
                     ' separator, is removed.

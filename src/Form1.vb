@@ -68,7 +68,7 @@ Public Class Form1
                     Dim wwwUrl As System.Net.WebRequest
                     Dim response As System.Net.WebResponse
                     ' Create the web request  
-                    tinyurl = "http://tinyurl.com/api-create.php?url=" + Trim(txturl.Text)
+                    tinyurl = "http://tinyurl.com/api-create.php?url=" + Uri.EscapeDataString(Trim(txturl.Text))
                     wwwUrl = System.Net.WebRequest.Create(tinyurl)
                     ' Get a response 
                     response = wwwUrl.GetResponse()
@@ -92,7 +92,7 @@ Public Class Form1
                     googleUrl = "https://www.googleapis.com/urlshortener/v1/url?fields=id"
                     Dim utf8 As New UTF8Encoding
                     Dim goo_request As HttpWebRequest = DirectCast(WebRequest.Create(googleUrl), HttpWebRequest)
-                    Dim byteArray As Byte() = utf8.GetBytes("{'longUrl': '" + txturl.Text + "'}")
+                    Dim byteArray As Byte() = utf8.GetBytes("{'longUrl': '" + txturl.Text.Replace("\", "\\").Replace("'", "\'") + "'}")
                     goo_request.ContentType = "application/json"
                     ' ContentLength must equal the number of bytes written below. That is the
                     ' UTF-8 byte count, which is larger than the character count when the URL has
@@ -107,7 +107,7 @@ Public Class Form1
                     Dim gooStreamReader As New System.IO.StreamReader(gooDataResponse)
                     Dim gob_response As String = gooStreamReader.ReadToEnd().ToString()
                     goo_response.Close()
-                    Dim replced As String = Replace(Replace(Replace(Replace(Replace(gob_response, Chr(34), ""), "}", ""), "{", ""), ":", "", 1, 1), "id", "")
+                    Dim replced As String = Replace(Replace(Replace(Replace(Replace(gob_response, Chr(34), ""), "}", ""), "{", ""), ":", "", 1, 1), "id", "", 1, 1)
                     tinyurl = replced.Trim()
                     urlList.Items.Add(tinyurl)
                     'google.com short .. End
@@ -118,7 +118,7 @@ Public Class Form1
                     Dim wwwUrl As System.Net.WebRequest
                     Dim response As System.Net.WebResponse
                     ' Create the web request  
-                    tinyurl = "http://clicky.me/app/api?username=syrito&password=YOUR_CLICKY_PASSWORD&url=" + Trim(txturl.Text)
+                    tinyurl = "http://clicky.me/app/api?username=syrito&password=YOUR_CLICKY_PASSWORD&url=" + Uri.EscapeDataString(Trim(txturl.Text))
                     wwwUrl = System.Net.WebRequest.Create(tinyurl)
                     ' Get a response 
                     response = wwwUrl.GetResponse()
@@ -136,7 +136,7 @@ Public Class Form1
                     Dim wwwUrl As System.Net.WebRequest
                     Dim response As System.Net.WebResponse
                     ' Create the web request  
-                    tinyurl = "http://ow.ly/api/1.1/url/shorten?apiKey=YOUR_OWLY_API_KEY&longUrl=" + Trim(txturl.Text)
+                    tinyurl = "http://ow.ly/api/1.1/url/shorten?apiKey=YOUR_OWLY_API_KEY&longUrl=" + Uri.EscapeDataString(Trim(txturl.Text))
                     wwwUrl = System.Net.WebRequest.Create(tinyurl)
                     ' Get a response 
                     response = wwwUrl.GetResponse()
@@ -161,7 +161,7 @@ Public Class Form1
                     Dim wwwUrl As System.Net.WebRequest
                     Dim response As System.Net.WebResponse
                     ' Create the web request  
-                    tinyurl = "http://tiny.cc/?c=rest_api&m=shorten&version=2.0.3&&longUrl=" + Trim(txturl.Text) + "&login=syrito&apiKey=YOUR_TINYCC_API_KEY"
+                    tinyurl = "http://tiny.cc/?c=rest_api&m=shorten&version=2.0.3&&longUrl=" + Uri.EscapeDataString(Trim(txturl.Text)) + "&login=syrito&apiKey=YOUR_TINYCC_API_KEY"
                     wwwUrl = System.Net.WebRequest.Create(tinyurl)
                     ' Get a response 
                     response = wwwUrl.GetResponse()
@@ -184,7 +184,7 @@ Public Class Form1
                     Dim wwwUrl As System.Net.WebRequest
                     Dim response As System.Net.WebResponse
                     ' Create the web request  
-                    tinyurl = "http://is.gd/create.php?format=simple&url=" + Trim(txturl.Text)
+                    tinyurl = "http://is.gd/create.php?format=simple&url=" + Uri.EscapeDataString(Trim(txturl.Text))
                     wwwUrl = System.Net.WebRequest.Create(tinyurl)
                     ' Get a response 
                     response = wwwUrl.GetResponse()
@@ -203,7 +203,7 @@ Public Class Form1
                     Dim wwwUrl As System.Net.WebRequest
                     Dim response As System.Net.WebResponse
                     ' Create the web request  
-                    tinyurl = "http://mcaf.ee/api/shorten?input_url=" + Trim(txturl.Text) + "&format=text"
+                    tinyurl = "http://mcaf.ee/api/shorten?input_url=" + Uri.EscapeDataString(Trim(txturl.Text)) + "&format=text"
                     wwwUrl = System.Net.WebRequest.Create(tinyurl)
                     ' Get a response 
                     response = wwwUrl.GetResponse()
@@ -257,7 +257,7 @@ Public Class Form1
 
         ' Empty parameters are left out of the query string altogether.
         If ToShorten.Long_URL <> String.Empty Then
-            shorten_url += "&longUrl=" + ToShorten.Long_URL
+            shorten_url += "&longUrl=" + Uri.EscapeDataString(ToShorten.Long_URL)
         End If
 
         If ToShorten.Domain <> String.Empty Then
@@ -335,7 +335,7 @@ Public Class Form1
                     Dim wwwUrl As System.Net.WebRequest
                     Dim response As System.Net.WebResponse
                     ' Create the web request  
-                    expandurl = "http://api.longurl.org/v2/expand?url=" + Trim(txturl.Text) + "&format=json"
+                    expandurl = "http://api.longurl.org/v2/expand?url=" + Uri.EscapeDataString(Trim(txturl.Text)) + "&format=json"
 
                     wwwUrl = System.Net.WebRequest.Create(expandurl)
                     ' Get a response 

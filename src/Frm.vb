@@ -40,7 +40,8 @@ Public Class Frm
     End Sub
 
     Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' SetText throws on empty text, so the form stays open.
+        ' SetText throws on empty text, so with nothing to copy the form stays open.
+        If txt_url.Text = "" Then Exit Sub
         Clipboard.SetText(txt_url.Text)
         Me.Close()
     End Sub

@@ -5,15 +5,15 @@ Public Class ShortenTests
     Sub ShortUrlListsOneShortUrlPerSiteThatExpandsBack()
         Using main As New Form1
             main.Show()
-            main.txturl.Text = "www.example.com/shorten"
+            main.txturl.Text = "www.example.com/shorten?a=1&b=2#top"
             Assert.Null(ClickAndReadBox(main.Button1))
             Dim popup As Frm = OpenForm(Of Frm)()
-            Assert.Equal("http://www.example.com/shorten", popup.Text)
+            Assert.Equal("http://www.example.com/shorten?a=1&b=2#top", popup.Text)
             Assert.Equal({"tinyurl.com", "bit.ly", "goo.gl", "clicky.me", "ow.ly", "tiny.cc", "is.gd", "mcaf.ee"},
                          popup.txt_url.Lines.Select(Function(url) New Uri(url).Host))
-            For Each url As String In popup.txt_url.Lines
+            For Each url As String In popup.txt_url.Lines.Append(popup.Text)
                 main.txturl.Text = url
-                Assert.Equal({"URL", "http://www.example.com/shorten"}, ClickAndReadBox(main.Button2))
+                Assert.Equal({"URL", popup.Text}, ClickAndReadBox(main.Button2))
             Next
             popup.Close()
         End Using

@@ -110,7 +110,9 @@ Module Program
             Case "is.gd" : Return Plain(url.Host, q("url"), 406)
             Case "mcaf.ee" : Return Plain(url.Host, q("input_url"), 400)
             Case "www.googleapis.com"
-                Dim longUrl As String = Regex.Match(body, "'longUrl':\s*'(.*)'").Groups(1).Value
+                Dim parsed As Match = Regex.Match(body, "^\{\s*'longUrl':\s*'((?:[^'\\]|\\.)*)'\s*\}$")
+                If Not parsed.Success Then Return (400, "{""error"":""Parse Error""}")
+                Dim longUrl As String = Regex.Replace(parsed.Groups(1).Value, "\\(.)", "$1")
                 If Not Valid(longUrl) Then Return (400, "{""error"":""Invalid value""}")
                 Return (200, "{""id"": ""http://goo.gl/" & Code("goo.gl", longUrl) & """}")
             Case "ow.ly"

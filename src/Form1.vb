@@ -22,7 +22,7 @@ Public Class Form1
     Private Const bly_format As String = "format=xml"
     Private Const bly_path As String = "http://api.bit.ly/v3/"
 
-    Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim fileReader As System.IO.StreamReader
         Dim urlList As New ListBox
         Dim tinyurl As String
@@ -311,7 +311,7 @@ Public Class Form1
 
     End Function
 
-    Private Sub KryptonButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If txturl.Text = Nothing Then
             MessageBox.Show("Enter URL", "URL is empty", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txturl.Focus()
@@ -366,7 +366,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub KryptonButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton1.Click
+    Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton1.Click
         ' This opens the about window.
         Form2.Show()
     End Sub

@@ -39,7 +39,7 @@ Partial Class Frm
         '
         Me.Button1.Location = New System.Drawing.Point(69, 140)
         Me.Button1.Name = "Button1"
-        Me.Button1.PaletteMode = CType(7, ComponentFactory.Krypton.Toolkit.PaletteMode)
+        Me.Button1.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2010Silver
         Me.Button1.Size = New System.Drawing.Size(119, 26)
         Me.Button1.TabIndex = 1
         Me.Button1.Values.Text = "copy to clipboard"
@@ -57,7 +57,7 @@ Partial Class Frm
         Me.MinimizeBox = False
         Me.Name = "Form2"
         Me.Opacity = 0.2
-        Me.PaletteMode = CType(7, ComponentFactory.Krypton.Toolkit.PaletteMode)
+        Me.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2010Silver
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.TopMost = True

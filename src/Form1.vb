@@ -103,12 +103,10 @@ Public Class Form1
                     Dim gooDataStream As Stream = goo_request.GetRequestStream()
                     gooDataStream.Write(byteArray, 0, byteArray.Length)
                     Dim goo_response As HttpWebResponse = DirectCast(goo_request.GetResponse(), HttpWebResponse)
-                    Dim gooDataResponse = goo_response.GetResponseStream()
-                    Dim gooStreamReader As New System.IO.StreamReader(gooDataResponse)
-                    Dim gob_response As String = gooStreamReader.ReadToEnd().ToString()
+                    Dim gooStreamReader As New System.IO.StreamReader(goo_response.GetResponseStream())
+                    Dim gob_response As String = gooStreamReader.ReadToEnd()
                     goo_response.Close()
-                    Dim replced As String = Replace(Replace(Replace(Replace(Replace(gob_response, Chr(34), ""), "}", ""), "{", ""), ":", "", 1, 1), "id", "", 1, 1)
-                    tinyurl = replced.Trim()
+                    tinyurl = Replace(Replace(Replace(Replace(Replace(gob_response, Chr(34), ""), "}", ""), "{", ""), ":", "", 1, 1), "id", "", 1, 1).Trim()
                     urlList.Items.Add(tinyurl)
                     'google.com short .. End
                 End If
@@ -242,7 +240,7 @@ Public Class Form1
 
                 ' Exception Handling End
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString, "Unknow Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(ex.Message, "Unknow Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
@@ -290,7 +288,7 @@ Public Class Form1
             ret.Status.Status_Code = xml_result.Root.Element("status_code").Value
             ret.Status.Status_txt = xml_result.Root.Element("status_txt").Value
         End If
-        Return (ret)
+        Return ret
 
     End Function
 
@@ -299,14 +297,10 @@ Public Class Form1
     ''' </summary>
     Public Function shorten(ByVal ToShorten As String) As String
 
-        Dim result As New bly_shorten_results()
-
         Dim query As New bly_shorten_parameters()
         query.Long_URL = ToShorten
 
-        result = shorten(query)
-
-        Return result.URL
+        Return shorten(query).URL
 
 
     End Function
@@ -356,7 +350,7 @@ Public Class Form1
 
                 End If
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString, "Unknow Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(ex.Message, "Unknow Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
 

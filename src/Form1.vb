@@ -1,5 +1,5 @@
 Imports bitly.bitly
-Imports System.xml
+Imports System.Xml
 Imports System.Net
 Imports System.Text
 Imports System.IO
@@ -104,9 +104,9 @@ Public Class Form1
                     gooDataStream.Write(byteArray, 0, byteArray.Length)
                     Dim goo_response As HttpWebResponse = DirectCast(goo_request.GetResponse(), HttpWebResponse)
                     Dim gooStreamReader As New System.IO.StreamReader(goo_response.GetResponseStream())
-                    Dim gob_response As String = gooStreamReader.ReadToEnd()
+                    Dim gooResultText As String = gooStreamReader.ReadToEnd()
                     goo_response.Close()
-                    tinyurl = Replace(Replace(Replace(Replace(Replace(gob_response, Chr(34), ""), "}", ""), "{", ""), ":", "", 1, 1), "id", "", 1, 1).Trim()
+                    tinyurl = Replace(Replace(Replace(Replace(Replace(gooResultText, Chr(34), ""), "}", ""), "{", ""), ":", "", 1, 1), "id", "", 1, 1).Trim()
                     urlList.Items.Add(tinyurl)
                     'google.com short .. End
                 End If
@@ -144,8 +144,8 @@ Public Class Form1
                     response.Close()
                     ' If the reply has no "shortUrl", index 1 does not exist and the outer Catch
                     ' runs. That skips every later service and the result window.
-                    Dim xresultText() As String = Split(resultText, "shortUrl")
-                    tinyurl = xresultText(1).Replace(Chr(34), "").Replace("\", "").Replace("}", "")
+                    Dim parts() As String = Split(resultText, "shortUrl")
+                    tinyurl = parts(1).Replace(Chr(34), "").Replace("\", "").Replace("}", "")
                     ' Only the first colon is removed, which is the key separator left over from
                     ' the split. The colon after "http" stays.
                     tinyurl = Replace(tinyurl, ":", "", 1, 1)
@@ -167,11 +167,11 @@ Public Class Form1
                     ' Read the stream 
                     Dim resultText As String = fileReader.ReadToEnd
                     response.Close()
-                    Dim splito() As String = Split(resultText, "short_url")
+                    Dim parts() As String = Split(resultText, "short_url")
                     ' The text after "short_url" also holds the following JSON fields, so it is
                     ' cut at the first comma to keep only this value.
-                    Dim ssi() As String = Split(splito(1), ",")
-                    tinyurl = ssi(0).Replace(Chr(34), "").Replace("\", "").Replace("}", "")
+                    Dim fields() As String = Split(parts(1), ",")
+                    tinyurl = fields(0).Replace(Chr(34), "").Replace("\", "").Replace("}", "")
                     tinyurl = Replace(tinyurl, ":", "", 1, 1)
                     tinyurl = tinyurl.Trim()
                     urlList.Items.Add(tinyurl)
@@ -341,8 +341,8 @@ Public Class Form1
                     ' The longurl.org JSON reply is split on "long-url". As with ow.ly, quotes,
                     ' backslashes and braces are then stripped, and only the first colon, the key
                     ' separator, is removed.
-                    Dim splito() As String = Split(resultText, "long-url")
-                    expandurl = (splito(1).Replace(Chr(34), "").Replace("\", "").Replace("}", "")).Replace("{", "")
+                    Dim parts() As String = Split(resultText, "long-url")
+                    expandurl = (parts(1).Replace(Chr(34), "").Replace("\", "").Replace("}", "")).Replace("{", "")
                     expandurl = Replace(expandurl, ":", "", 1, 1)
                     expandurl = Trim(expandurl)
                     MessageBox.Show(expandurl, "URL", MessageBoxButtons.OK, MessageBoxIcon.Information)

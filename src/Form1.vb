@@ -251,7 +251,7 @@ Public Class Form1
 
         Dim client As System.Net.WebClient = New WebClient()
         Dim shorten_url As String
-        shorten_url = "http://api.bit.ly/v3/shorten?login=" + our_login + "&apiKey=" + our_apiKey + "&" + bly_format
+        shorten_url = bly_path + "shorten?login=" + our_login + "&apiKey=" + our_apiKey + "&" + bly_format
 
         ' Empty parameters are left out of the query string altogether.
         If ToShorten.Long_URL <> String.Empty Then
